@@ -2,7 +2,7 @@ Imports System.IO
 
 Module Module1
     Public _sdriver As String = "Provider=Microsoft.ACE.OLEDB.12.0;"
-    Public _thumuc As String = "C:\tkt19\"
+    Public _thumuc As String = My.Settings.thumuc
     Public _fchung As String = _sdriver & "Data Source=" & _thumuc + "chung\" + "chung.mdb"
     Public _fdata As String, _bieu As String, _slct As Integer, _sltruong As Integer
     Public _phan As String

@@ -43,6 +43,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("C:\tkt19\")> _
+        Public ReadOnly Property thumuc() As String
+            Get
+                Return CType(Me("thumuc"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
