@@ -1,0 +1,38 @@
+Imports Mono.Data.Sqlite
+
+' A data folder in a temporary directory, laid out as tkt19/, with chung.mdb made from the checkout's
+' chung.sql and the checkout's bcchuan.rdlc; _thumuc and _fchung point at it.
+Friend Module Data
+    Private ReadOnly checkout As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../"))
+
+    Function MakeFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "hsln-" & Guid.NewGuid().ToString("N")) & "/"
+        For Each part As String In {"chung", "data", "hsln"}
+            Directory.CreateDirectory(folder & part)
+        Next
+        Run(folder & "chung/chung.mdb", File.ReadAllText(checkout & "tkt19/chung/chung.sql"))
+        File.Copy(checkout & "tkt19/hsln/bcchuan.rdlc", folder & "hsln/bcchuan.rdlc")
+        _thumuc = folder
+        _fchung = _sdriver & "Data Source=" & _thumuc + "chung\" + "chung.mdb"
+        Return folder
+    End Function
+
+    ' Runs SQL on a SQLite file, making the file where it is missing.
+    Sub Run(file As String, sql As String)
+        Using connection As New SqliteConnection("Data Source=" & file)
+            connection.Open()
+            Using command As New SqliteCommand(sql, connection)
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Function Read(file As String, sql As String) As String
+        Using connection As New SqliteConnection("Data Source=" & file)
+            connection.Open()
+            Using command As New SqliteCommand(sql, connection)
+                Return Convert.ToString(command.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+End Module
