@@ -91,7 +91,7 @@ Public Class Chinh
 
         Lthongbao.Text = "Đang cộng dồn hai cấp...."
         Me.Refresh()
-        _driver = _sdriver & "Data Source=" & _thumuc & "data\" & "B07" & _ky & _nam & ".t" & _xdonvi
+        _driver = _thumuc & "data\" & "B07" & _ky & _nam & ".t" & _xdonvi
 
         cong2cap(_driver, "haicap2", "tdata2", "hdata2")
         Lthongbao.Text = ""

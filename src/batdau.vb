@@ -64,6 +64,10 @@ Public Class batdau
         _tlapbieu = tnguoilap.Text
         _lanhdao = clanhdao.Text
         _tlanhdao = hotenld.Text
+        _lapbieu2 = cnguoilap2.Text
+        _tlapbieu2 = tnguoilap2.Text
+        _lanhdao2 = clanhdao2.Text
+        _tlanhdao2 = hotenld2.Text
         If CInt(_ky) < 13 Then
             Chinh.Lky.Text = "Thống kê tháng " & _ky & "/20" & _nam
         ElseIf CInt(_ky) = 13 Then
