@@ -10,10 +10,6 @@ Namespace Global.System.Data.OleDb
         Friend Inner As SqliteConnection
         Public Property ConnectionString As String
 
-        Shared Sub New()
-            SqliteFunction.RegisterFunction(GetType(ValFunction))
-        End Sub
-
         Public Sub New()
         End Sub
 
@@ -150,7 +146,8 @@ Namespace Global.System.Data.OleDb
         End Sub
     End Class
 
-    ' Access's Val() in SQL: the number at the start of the text, 0 where there is none.
+    ' Access's Val() in SQL: the number at the start of the text, 0 where there is none. Mono.Data.Sqlite
+    ' finds this class by its attribute and registers it on every connection.
     <SqliteFunction(Name:="val", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend Class ValFunction
         Inherits SqliteFunction
