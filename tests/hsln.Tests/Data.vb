@@ -1,3 +1,4 @@
+Imports hsln.My
 Imports Mono.Data.Sqlite
 
 ' A data folder in a temporary directory, laid out as tkt19/, with chung.mdb made from the checkout's
@@ -15,6 +16,19 @@ Friend Module Data
         _thumuc = folder
         _fchung = _sdriver & "Data Source=" & _thumuc + "chung\" + "chung.mdb"
         Return folder
+    End Function
+
+    ' Shows the main window as the program does: its Load opens the start dialog, where edit plays the
+    ' user, who then presses Tiếp tục.
+    Function Start(edit As Action(Of batdau)) As Chinh
+        Dim dialog As batdau = MyProject.Forms.batdau
+        AddHandler dialog.Shown, Sub()
+                                     edit(dialog)
+                                     dialog.Btieptuc.PerformClick()
+                                 End Sub
+        MyProject.Forms.Chinh.Show()
+        dialog.Dispose()
+        Return MyProject.Forms.Chinh
     End Function
 
     ' Runs SQL on a SQLite file, making the file where it is missing.

@@ -2,7 +2,7 @@ Imports hsln.My
 
 ' What the report dialog showed after Tổng hợp: its title, the viewer's parameters and the solieu
 ' column of the viewer's rows.
-Public Class Shown
+Public Class Viewed
     Public Title As String
     Public Parameters As New Dictionary(Of String, String)
     Public Solieu As String
@@ -27,9 +27,9 @@ Friend Module Reports
 
     ' Clicks a menu item of the main window; in the report dialog it opens, presses Tổng hợp, reads
     ' what the viewer shows, then presses Thoát.
-    Function OpenReport(item As Func(Of Chinh, ToolStripMenuItem)) As Shown
+    Function OpenReport(item As Func(Of Chinh, ToolStripMenuItem)) As Viewed
         Dim dialog As baocao = MyProject.Forms.baocao
-        Dim result As New Shown
+        Dim result As New Viewed
         AddHandler dialog.Shown, Sub()
                                      dialog.Button1.PerformClick()
                                      result.Title = dialog.Text
@@ -54,7 +54,7 @@ Public Class ReportTests
     <Fact>
     Public Sub ProvincePartISumsTdataAndSavesSolieu()
         DataFile(folder, "B01", Table("tdata", "173,2,3", "134,1,1"), Table("hdata", "173,4,5"))
-        Dim report As Shown = OpenReport(Function(main) main.ToolStripMenuItem1)
+        Dim report As Viewed = OpenReport(Function(main) main.ToolStripMenuItem1)
         Assert.Equal("Thống kê cấp tỉnh", report.Title)
         Assert.Equal("Thống kê cấp tỉnh", report.Parameters("capbaocao"))
         Assert.Equal("0,3,4,3,0,0,0,0,0,0,0,0,0", Solieu(folder, "liennganh1"))
@@ -66,7 +66,7 @@ Public Class ReportTests
         DataFile(folder, "B01", Table("tdata", "173,2,3"), Table("hdata", "173,4,5", "134,1,1"))
         DataFile(folder, "B05", Table("tdata", "173,7,7"), Table("hdata", "173,7,7"))
         DataFile(folder, "B06", Table("tdata", "173,7,7"), Table("hdata", "173,7,7"))
-        Dim report As Shown = OpenReport(Function(main) main.BáoCáoLiênNgànhPhần1ToolStripMenuItem1)
+        Dim report As Viewed = OpenReport(Function(main) main.BáoCáoLiênNgànhPhần1ToolStripMenuItem1)
         Assert.Equal("Thống kê cấp huyện", report.Title)
         Assert.Equal("Thống kê cấp huyện", report.Parameters("capbaocao"))
         Assert.Equal("0,5,6,5,0,0,0,0,0,0,0,0,0", Solieu(folder, "liennganh1"))
@@ -76,7 +76,7 @@ Public Class ReportTests
     Public Sub TwoLevelPartIMergesTdataThenHdataIntoHaicap()
         DataFile(folder, "B01", Table("tdata", "173,2,3", "134,1,1"), Table("hdata", "173,4,5"), Table("haicap", "0,100,100"))
         DataFile(folder, "B05", Table("tdata", "173,1,2"), Table("haicap", "0,100,100"))
-        Dim report As Shown = OpenReport(Function(main) main.BáoCáoLiênNgànhPhần1ToolStripMenuItem)
+        Dim report As Viewed = OpenReport(Function(main) main.BáoCáoLiênNgànhPhần1ToolStripMenuItem)
         Assert.Equal("173:2,134:1,173:4", Read(folder & "data/B010324.t01", "SELECT group_concat(dieu || ':' || sovu) FROM haicap"))
         Assert.Equal("Thống kê cấp tỉnh + huyện", report.Title)
         Assert.Equal("Thống kê cấp tỉnh + huyện", report.Parameters("capbaocao"))
@@ -87,7 +87,7 @@ Public Class ReportTests
     Public Sub TwoLevelPartIIMergesB07Haicap2()
         DataFile(folder, "B07", Table("tdata1"), Table("hdata1"), Table("haicap1"),
                  Table("tdata2", "173,1,2"), Table("hdata2", "134,3,4"), Table("haicap2", "0,100,100"))
-        Dim report As Shown = OpenReport(Function(main) main.BáoCáoLiênNgànhPhầnIIToolStripMenuItem1)
+        Dim report As Viewed = OpenReport(Function(main) main.BáoCáoLiênNgànhPhầnIIToolStripMenuItem1)
         Assert.Equal("Thống kê cấp tỉnh + huyện", report.Title)
         Assert.Equal("0,0,6,4", Solieu(folder, "liennganh2"))
     End Sub
@@ -95,16 +95,12 @@ Public Class ReportTests
     ' The signers come from the start dialog as the user edited them; Part I takes the second set.
     <Fact>
     Public Sub ViewerGetsTheParametersOfEachPartWithTheSignersAsEdited()
-        Dim dialog As batdau = MyProject.Forms.batdau
-        AddHandler dialog.Shown, Sub()
-                                     dialog.cnguoilap2.Text = "CƠ QUAN CSĐT"
-                                     dialog.tnguoilap2.Text = "Đỗ Văn Giang"
-                                     dialog.clanhdao2.Text = "TÒA ÁN NHÂN DÂN"
-                                     dialog.hotenld2.Text = "Vũ Thị Hoa"
-                                     dialog.Btieptuc.PerformClick()
-                                 End Sub
-        Dim main As Chinh = MyProject.Forms.Chinh
-        main.Show()
+        Dim main As Chinh = Start(Sub(dialog)
+                                      dialog.cnguoilap2.Text = "CƠ QUAN CSĐT"
+                                      dialog.tnguoilap2.Text = "Đỗ Văn Giang"
+                                      dialog.clanhdao2.Text = "TÒA ÁN NHÂN DÂN"
+                                      dialog.hotenld2.Text = "Vũ Thị Hoa"
+                                  End Sub)
         Try
             Dim common As New Dictionary(Of String, String) From {
                 {"coquan", "TỈNH HÀ NAM"}, {"thoigian", "Kỳ thống kê 03/2024"},
@@ -120,7 +116,6 @@ Public Class ReportTests
             Assert.Equal(partII, OpenReport(Function(m) m.BáoCáoLiênNgànhPhầnIIToolStripMenuItem).Parameters)
         Finally
             main.Close()
-            dialog.Dispose()
         End Try
     End Sub
 End Class

@@ -29,27 +29,22 @@ Public Class ContinueTests
     <InlineData("RadioButton14", "14", "Thống kê 12 tháng năm 24")>
     Public Sub TiepTucSavesThePeriodAndSignersAndSetsTheHeading(button As String, ky As String, heading As String)
         Dim folder As String = MakeFolder()
-        Dim dialog As batdau = MyProject.Forms.batdau
-        AddHandler dialog.Shown, Sub()
-                                     CType(dialog.GroupBox3.Controls(button), RadioButton).Checked = True
-                                     dialog.mnam.Text = "2024"
-                                     dialog.tnguoilap.Text = "Hoàng Văn Em"
-                                     dialog.Btieptuc.PerformClick()
-                                 End Sub
-        Dim main As Chinh = MyProject.Forms.Chinh
-        main.Show()
+        Dim main As Chinh = Start(Sub(dialog)
+                                      CType(dialog.GroupBox3.Controls(button), RadioButton).Checked = True
+                                      dialog.mnam.Text = "2024"
+                                      dialog.tnguoilap.Text = "Hoàng Văn Em"
+                                  End Sub)
         Try
             Assert.Equal(heading, main.Lky.Text)
             Assert.Equal(ky & "|2024|Hoàng Văn Em", Read(folder & "chung/chung.mdb", "SELECT ky || '|' || nam || '|' || tlapbieu FROM dsbieu WHERE bieu='HSLN'"))
         Finally
             main.Close()
-            dialog.Dispose()
         End Try
     End Sub
 End Class
 
 Public Class YearTests
-    ' The year box refuses a year outside 2019-2030, or none, with a message, and keeps the focus.
+    ' The year box refuses a year outside 2019-2030, or none: it shows a message and cancels the validation.
     <Theory>
     <InlineData("", False)>
     <InlineData("2031", False)>
