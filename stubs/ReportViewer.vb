@@ -65,8 +65,6 @@ Namespace Global.Microsoft.Reporting.WinForms
 
         Public Property ProcessingMode As ProcessingMode
         Public Property LocalReport As New LocalReport
-        ' No layout is drawn, so the display mode is only kept.
-        Public Property DisplayMode As DisplayMode
 
         Public Sub New()
             Controls.Add(rowGrid)
@@ -79,8 +77,8 @@ Namespace Global.Microsoft.Reporting.WinForms
             rowGrid.Columns.Clear()
         End Sub
 
+        ' No layout is drawn, so there is no display mode to switch.
         Public Sub SetDisplayMode(mode As DisplayMode)
-            DisplayMode = mode
         End Sub
 
         ' Shows the parameters, then the rows of the data source named by the file's dataset, one
@@ -88,6 +86,7 @@ Namespace Global.Microsoft.Reporting.WinForms
         Public Sub RefreshReport()
             Dim dataSet As XElement = LocalReport.Definitions("DataSet").First()
             Dim fields As List(Of XElement) = dataSet.Descendants().Where(Function(e) e.Name.LocalName = "Field").ToList()
+            Dim dataFields As List(Of String) = fields.Select(Function(f) f.Elements().First(Function(e) e.Name.LocalName = "DataField").Value).ToList()
             Dim source As ReportDataSource = LocalReport.DataSources.First(Function(s) s.Name = dataSet.Attribute("Name").Value)
             parameterBox.Lines = LocalReport.Parameters.Select(Function(p) p.Name & ": " & p.Value).ToArray()
             rowGrid.Columns.Clear()
@@ -95,7 +94,7 @@ Namespace Global.Microsoft.Reporting.WinForms
                 rowGrid.Columns.Add(field.Attribute("Name").Value, field.Attribute("Name").Value)
             Next
             For Each row As DataRow In CType(source.Value, DataTable).Rows
-                rowGrid.Rows.Add(fields.Select(Function(f) row(f.Elements().First(Function(e) e.Name.LocalName = "DataField").Value)).ToArray())
+                rowGrid.Rows.Add(dataFields.Select(Function(d) row(d)).ToArray())
             Next
         End Sub
     End Class
