@@ -1,5 +1,6 @@
 Imports hsln.My
 Imports Mono.Data.Sqlite
+Imports System.Reflection
 
 ' A data folder in a temporary directory, laid out as tkt19/, with chung.mdb made from the checkout's
 ' chung.sql and the checkout's bcchuan.rdlc; _thumuc and _fchung point at it.
@@ -30,6 +31,11 @@ Friend Module Data
         dialog.Dispose()
         Return MyProject.Forms.Chinh
     End Function
+
+    ' Raises a control's own event (OnClick, OnKeyDown), as a click or a key on it does.
+    Sub Raise(control As Control, raiser As String, args As EventArgs)
+        GetType(Control).GetMethod(raiser, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {args})
+    End Sub
 
     ' Runs SQL on a SQLite file, making the file where it is missing.
     Sub Run(file As String, sql As String)

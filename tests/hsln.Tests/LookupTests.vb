@@ -1,14 +1,7 @@
-Imports System.Reflection
-
 ' The unit look-up, shown as a caller shows it, on chung.mdb's units and one whose code is not a number.
 Public Class LookupTests
     Public Sub New()
         Run(MakeFolder() & "chung/chung.mdb", "INSERT INTO dv VALUES ('AB', 'Đơn vị không số')")
-    End Sub
-
-    ' Raises the list's own Click or KeyDown event, as a click or a key on it does.
-    Private Shared Sub Raise(list As ListView, raiser As String, args As EventArgs)
-        GetType(Control).GetMethod(raiser, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, {args})
     End Sub
 
     Private Shared Function Choose(bang As String, choice As Action(Of tracuu)) As List(Of String)

@@ -18,6 +18,23 @@ Public Class StartTests
             Assert.Equal("BIỂU HÌNH SỰ LIÊN NGÀNH", MyProject.Forms.Chinh.tieudebieu.Text)
         End Using
     End Sub
+
+    ' Enter in the year box and the two signers' names is taken by its handler, which sends a TAB to
+    ' move on; another key is left to the box.
+    <Fact>
+    Public Sub EnterInTheYearAndNameBoxesIsTakenToMoveOn()
+        MakeFolder()
+        Using dialog As New batdau()
+            dialog.Show()
+            For Each box As TextBox In {dialog.mnam, dialog.tnguoilap, dialog.hotenld}
+                Dim enter As New KeyEventArgs(Keys.Enter), other As New KeyEventArgs(Keys.D2)
+                Raise(box, "OnKeyDown", enter)
+                Raise(box, "OnKeyDown", other)
+                Assert.True(enter.SuppressKeyPress, box.Name)
+                Assert.False(other.SuppressKeyPress, box.Name)
+            Next
+        End Using
+    End Sub
 End Class
 
 Public Class ContinueTests
