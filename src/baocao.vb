@@ -34,13 +34,13 @@ Public Class baocao
         rparam.Add(rp)
         ' Only the liennganh1 table takes the second set of signers.
         If _phan = "liennganh1" Then
-            rp = New Microsoft.Reporting.WinForms.ReportParameter("lanhdao", _lapbieu2)
+            rp = New Microsoft.Reporting.WinForms.ReportParameter("lanhdao", _lanhdao2)
             rparam.Add(rp)
-            rp = New Microsoft.Reporting.WinForms.ReportParameter("tlanhdao", _tlapbieu2)
+            rp = New Microsoft.Reporting.WinForms.ReportParameter("tlanhdao", _tlanhdao2)
             rparam.Add(rp)
-            rp = New Microsoft.Reporting.WinForms.ReportParameter("nguoilap2", _lanhdao2)
+            rp = New Microsoft.Reporting.WinForms.ReportParameter("nguoilap2", _lapbieu2)
             rparam.Add(rp)
-            rp = New Microsoft.Reporting.WinForms.ReportParameter("tnguoilap2", _tlanhdao2)
+            rp = New Microsoft.Reporting.WinForms.ReportParameter("tnguoilap2", _tlapbieu2)
             rparam.Add(rp)
         Else
             rp = New Microsoft.Reporting.WinForms.ReportParameter("lanhdao", _lanhdao)

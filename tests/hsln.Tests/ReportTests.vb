@@ -107,8 +107,8 @@ Public Class ReportTests
                 {"nguoilap", "VIỆN KIỂM SÁT"}, {"tnguoilap", "Nguyễn Văn An"},
                 {"ngayky", "Hà Nam, ngày " & DateTime.Now.ToString("dd/MM/yyyy")}, {"capbaocao", "Thống kê cấp tỉnh"}}
             Dim partI As New Dictionary(Of String, String)(common) From {
-                {"tieude", "THỐNG KÊ HÌNH SỰ LIÊN NGÀNH"}, {"lanhdao", "CƠ QUAN CSĐT"}, {"tlanhdao", "Đỗ Văn Giang"},
-                {"nguoilap2", "TÒA ÁN NHÂN DÂN"}, {"tnguoilap2", "Vũ Thị Hoa"}}
+                {"tieude", "THỐNG KÊ HÌNH SỰ LIÊN NGÀNH"}, {"lanhdao", "TÒA ÁN NHÂN DÂN"}, {"tlanhdao", "Vũ Thị Hoa"},
+                {"nguoilap2", "CƠ QUAN CSĐT"}, {"tnguoilap2", "Đỗ Văn Giang"}}
             Dim partII As New Dictionary(Of String, String)(common) From {
                 {"tieude", "THỐNG KÊ VIỆC THI HÀNH ÁN TẠI TRẠI GIAM"}, {"lanhdao", "TRẠI GIAM"}, {"tlanhdao", "Trần Văn Bình"},
                 {"nguoilap2", " "}, {"tnguoilap2", " "}}
