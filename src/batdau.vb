@@ -58,7 +58,7 @@ Public Class batdau
         ' The padding comes only after the save, so the stored ky stays unpadded. For example, "3"
         ' becomes "03" for the heading.
         If Val(_ky) < 10 Then _ky = "0" & _ky
-        ' This keeps the two-digit year: "2024" gives "24", which the heading writes after "/20".
+        ' This keeps the two-digit year: "2024" gives "24", which the headings write after "20".
         _nam = Mid(RTrim(LTrim(mnam.Text)), 3, 2)
         _lapbieu = cnguoilap.Text
         _tlapbieu = tnguoilap.Text
@@ -71,9 +71,9 @@ Public Class batdau
         If CInt(_ky) < 13 Then
             Chinh.Lky.Text = "Thống kê tháng " & _ky & "/20" & _nam
         ElseIf CInt(_ky) = 13 Then
-            Chinh.Lky.Text = "Thống kê 6 tháng năm " & _nam
+            Chinh.Lky.Text = "Thống kê 6 tháng năm 20" & _nam
         Else
-            Chinh.Lky.Text = "Thống kê 12 tháng năm " & _nam
+            Chinh.Lky.Text = "Thống kê 12 tháng năm 20" & _nam
         End If
         Me.Close()
     End Sub

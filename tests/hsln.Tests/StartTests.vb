@@ -42,8 +42,8 @@ Public Class ContinueTests
     ' year, edits a signer and presses Tiếp tục.
     <Theory>
     <InlineData("RadioButton3", "3", "Thống kê tháng 03/2024")>
-    <InlineData("RadioButton13", "13", "Thống kê 6 tháng năm 24")>
-    <InlineData("RadioButton14", "14", "Thống kê 12 tháng năm 24")>
+    <InlineData("RadioButton13", "13", "Thống kê 6 tháng năm 2024")>
+    <InlineData("RadioButton14", "14", "Thống kê 12 tháng năm 2024")>
     Public Sub TiepTucSavesThePeriodAndSignersAndSetsTheHeading(button As String, ky As String, heading As String)
         Dim folder As String = MakeFolder()
         Dim main As Chinh = Start(Sub(dialog)
