@@ -26,20 +26,23 @@ Module Module1
         Dim ketnoitra As New OleDb.OleDbConnection(), lenhtra As New OleDb.OleDbCommand(), drtra As OleDb.OleDbDataReader, strtra As String, Chuoitra As String
         ketnoitra.ConnectionString = duongdan
         ketnoitra.Open()
-        strtra = "SELECT ma,noidung FROM " & tenbang & " where ma=? and " + dieukien
-        lenhtra = New OleDb.OleDbCommand(strtra, ketnoitra)
-        ' OleDb binds parameters by position to the ? marks, so the name is ignored; a null vma is
-        ' sent as an empty string.
-        lenhtra.Parameters.AddWithValue("@ma", If(vma, ""))
-        drtra = lenhtra.ExecuteReader
-        If drtra.Read Then
-            Chuoitra = drtra("noidung").ToString
-        Else
-            Chuoitra = ""
-        End If
-        lenhtra.Dispose()
-        drtra.Dispose()
-        ketnoitra.Close()
+        Try
+            strtra = "SELECT ma,noidung FROM " & tenbang & " where ma=? and " + dieukien
+            lenhtra = New OleDb.OleDbCommand(strtra, ketnoitra)
+            ' OleDb binds parameters by position to the ? marks, so the name is ignored; a null vma is
+            ' sent as an empty string.
+            lenhtra.Parameters.AddWithValue("@ma", If(vma, ""))
+            drtra = lenhtra.ExecuteReader
+            If drtra.Read Then
+                Chuoitra = drtra("noidung").ToString
+            Else
+                Chuoitra = ""
+            End If
+            lenhtra.Dispose()
+            drtra.Dispose()
+        Finally
+            ketnoitra.Close()
+        End Try
         Return Chuoitra
     End Function
     ''' <summary>
