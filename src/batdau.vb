@@ -109,7 +109,9 @@ Public Class batdau
             _tgthongke = LTrim(dbreader("tgthongke").ToString())
         Else
             MsgBox("Không có dữ liệu hệ thống!")
+            myconn.Close()
             Application.Exit()
+            Exit Sub
         End If
         dbcmd.Dispose()
         dbreader.Dispose()
