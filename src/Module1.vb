@@ -131,31 +131,34 @@ p_sauketthuc:
         If Not File.Exists(fn) Then Exit Sub
         Conn = New OleDb.OleDbConnection(_sdriver & "Data Source=" + fn)
         Conn.Open()
-        ' Rows are deleted before any insert, so a failing insert leaves tbang empty or partly
-        ' filled.
-        strcm = "delete from " & tbang
-        comm = New OleDb.OleDbCommand(strcm, Conn)
-        comm.ExecuteNonQuery()
         Try
-            ' Dropping the key lets both sources hold the same key values; the error when no such
-            ' index exists is ignored.
-            strcm = "DROP INDEX PrimaryKey ON " & tbang
+            ' Rows are deleted before any insert, so a failing insert leaves tbang empty or partly
+            ' filled.
+            strcm = "delete from " & tbang
             comm = New OleDb.OleDbCommand(strcm, Conn)
             comm.ExecuteNonQuery()
-        Catch ex As Exception
+            Try
+                ' Dropping the key lets both sources hold the same key values; the error when no such
+                ' index exists is ignored.
+                strcm = "DROP INDEX PrimaryKey ON " & tbang
+                comm = New OleDb.OleDbCommand(strcm, Conn)
+                comm.ExecuteNonQuery()
+            Catch ex As Exception
+            End Try
+            If phan1 <> Nothing Then
+                strcm = "INSERT INTO " & tbang + " select * from [" + phan1 + "]"
+                comm = New OleDb.OleDbCommand(strcm, Conn)
+                comm.ExecuteNonQuery()
+                comm.Dispose()
+            End If
+            If phan2 <> Nothing Then
+                strcm = "INSERT INTO " & tbang + " select * from [" + phan2 + "]"
+                comm = New OleDb.OleDbCommand(strcm, Conn)
+                comm.ExecuteNonQuery()
+                comm.Dispose()
+            End If
+        Finally
+            Conn.Close()
         End Try
-        If phan1 <> Nothing Then
-            strcm = "INSERT INTO " & tbang + " select * from [" + phan1 + "]"
-            comm = New OleDb.OleDbCommand(strcm, Conn)
-            comm.ExecuteNonQuery()
-            comm.Dispose()
-        End If
-        If phan2 <> Nothing Then
-            strcm = "INSERT INTO " & tbang + " select * from [" + phan2 + "]"
-            comm = New OleDb.OleDbCommand(strcm, Conn)
-            comm.ExecuteNonQuery()
-            comm.Dispose()
-        End If
-        Conn.Close()
     End Sub
 End Module
