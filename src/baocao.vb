@@ -12,7 +12,11 @@ Public Class baocao
         Dim dt As New DataTable
         ' Any "]" in the table name is doubled so the name stays inside one bracketed identifier.
         Dim da As New OleDbDataAdapter("select * from [" & _phan.Replace("]", "]]") & "]", con)
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            con.Close()
+        End Try
 
 
         ReportViewer1.Reset()
@@ -85,7 +89,6 @@ Public Class baocao
         da.Dispose()
         dt.Dispose()
         cmd.Dispose()
-        con.Close()
     End Sub
 
     Private Sub Bthoat_Click(sender As Object, e As EventArgs) Handles bthoat.Click
