@@ -87,13 +87,13 @@ Public Class Chinh
         _bang = "ha"
         _bieu = "THỐNG KÊ VIỆC THI HÀNH ÁN TẠI TRẠI GIAM"
         _phan = "liennganh2"
-        Dim _driver As String
+        Dim _strpath As String
 
         Lthongbao.Text = "Đang cộng dồn hai cấp...."
         Me.Refresh()
-        _driver = _thumuc & "data\" & "B07" & _ky & _nam & ".t" & _xdonvi
+        _strpath = _thumuc & "data\" & "B07" & _ky & _nam & ".t" & _xdonvi
 
-        cong2cap(_driver, "haicap2", "tdata2", "hdata2")
+        cong2cap(_strpath, "haicap2", "tdata2", "hdata2")
         Lthongbao.Text = ""
         Me.Refresh()
         baocao.ShowDialog()
