@@ -27,7 +27,7 @@ Partial Class Chinh
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.BáoCáoLiênNgànhPhầnIIToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.CấpTỉnhToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CấpHuyệnToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BáoCáoLiênNgànhPhần1ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.BáoCáoLiênNgànhPhầnIIToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
@@ -46,7 +46,7 @@ Partial Class Chinh
         'MenuStrip1
         '
         Me.MenuStrip1.ImageScalingSize = New System.Drawing.Size(24, 24)
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CấpTỉnhToolStripMenuItem, Me.CấpTỉnhToolStripMenuItem1, Me.TổngHợpHaiCấpToolStripMenuItem, Me.ThoátToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CấpTỉnhToolStripMenuItem, Me.CấpHuyệnToolStripMenuItem, Me.TổngHợpHaiCấpToolStripMenuItem, Me.ThoátToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Padding = New System.Windows.Forms.Padding(4, 2, 0, 2)
@@ -78,12 +78,12 @@ Partial Class Chinh
         Me.BáoCáoLiênNgànhPhầnIIToolStripMenuItem.Size = New System.Drawing.Size(214, 22)
         Me.BáoCáoLiênNgànhPhầnIIToolStripMenuItem.Text = "Báo cáo liên ngành Phần II"
         '
-        'CấpTỉnhToolStripMenuItem1
+        'CấpHuyệnToolStripMenuItem
         '
-        Me.CấpTỉnhToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BáoCáoLiênNgànhPhần1ToolStripMenuItem1, Me.ToolStripSeparator2, Me.BáoCáoLiênNgànhPhầnIIToolStripMenuItem2})
-        Me.CấpTỉnhToolStripMenuItem1.Name = "CấpTỉnhToolStripMenuItem1"
-        Me.CấpTỉnhToolStripMenuItem1.Size = New System.Drawing.Size(76, 20)
-        Me.CấpTỉnhToolStripMenuItem1.Text = "Cấp huyện"
+        Me.CấpHuyệnToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BáoCáoLiênNgànhPhần1ToolStripMenuItem1, Me.ToolStripSeparator2, Me.BáoCáoLiênNgànhPhầnIIToolStripMenuItem2})
+        Me.CấpHuyệnToolStripMenuItem.Name = "CấpHuyệnToolStripMenuItem"
+        Me.CấpHuyệnToolStripMenuItem.Size = New System.Drawing.Size(76, 20)
+        Me.CấpHuyệnToolStripMenuItem.Text = "Cấp huyện"
         '
         'BáoCáoLiênNgànhPhần1ToolStripMenuItem1
         '
@@ -209,7 +209,7 @@ Partial Class Chinh
 
     End Sub
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents CấpTỉnhToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CấpHuyệnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ThoátToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tieudebieu As System.Windows.Forms.Label
     Friend WithEvents Lcoquan As System.Windows.Forms.Label
