@@ -24,7 +24,7 @@ Partial Class Chinh
     Private Sub InitializeComponent()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.CấpTỉnhToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BáoCáoLiênNgànhIToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.BáoCáoLiênNgànhPhầnIIToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CấpHuyệnToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -56,16 +56,16 @@ Partial Class Chinh
         '
         'CấpTỉnhToolStripMenuItem
         '
-        Me.CấpTỉnhToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripSeparator1, Me.BáoCáoLiênNgànhPhầnIIToolStripMenuItem})
+        Me.CấpTỉnhToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BáoCáoLiênNgànhIToolStripMenuItem, Me.ToolStripSeparator1, Me.BáoCáoLiênNgànhPhầnIIToolStripMenuItem})
         Me.CấpTỉnhToolStripMenuItem.Name = "CấpTỉnhToolStripMenuItem"
         Me.CấpTỉnhToolStripMenuItem.Size = New System.Drawing.Size(64, 20)
         Me.CấpTỉnhToolStripMenuItem.Text = "Cấp tỉnh"
         '
-        'ToolStripMenuItem1
+        'BáoCáoLiênNgànhIToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(214, 22)
-        Me.ToolStripMenuItem1.Text = "Báo cáo liên ngành I"
+        Me.BáoCáoLiênNgànhIToolStripMenuItem.Name = "BáoCáoLiênNgànhIToolStripMenuItem"
+        Me.BáoCáoLiênNgànhIToolStripMenuItem.Size = New System.Drawing.Size(214, 22)
+        Me.BáoCáoLiênNgànhIToolStripMenuItem.Text = "Báo cáo liên ngành I"
         '
         'ToolStripSeparator1
         '
@@ -222,7 +222,7 @@ Partial Class Chinh
     Friend WithEvents BáoCáoLiênNgànhPhần1ToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
     Friend WithEvents BáoCáoLiênNgànhPhầnIIToolStripMenuItem1 As ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents BáoCáoLiênNgànhIToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents BáoCáoLiênNgànhPhần1ToolStripMenuItem1 As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
     Friend WithEvents BáoCáoLiênNgànhPhầnIIToolStripMenuItem2 As ToolStripMenuItem

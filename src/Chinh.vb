@@ -63,7 +63,7 @@ Public Class Chinh
         baocao.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub BáoCáoLiênNgànhIToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BáoCáoLiênNgànhIToolStripMenuItem.Click
         _bang = "td"
         _bieu = "THỐNG KÊ HÌNH SỰ LIÊN NGÀNH"
         _phan = "liennganh1"

@@ -54,7 +54,7 @@ Public Class ReportTests
     <Fact>
     Public Sub ProvincePartISumsTdataAndSavesSolieu()
         DataFile(folder, "B01", Table("tdata", "173,2,3", "134,1,1"), Table("hdata", "173,4,5"))
-        Dim report As Viewed = OpenReport(Function(main) main.ToolStripMenuItem1)
+        Dim report As Viewed = OpenReport(Function(main) main.BáoCáoLiênNgànhIToolStripMenuItem)
         Assert.Equal("Thống kê cấp tỉnh", report.Title)
         Assert.Equal("Thống kê cấp tỉnh", report.Parameters("capbaocao"))
         Assert.Equal("0,3,4,3,0,0,0,0,0,0,0,0,0", Solieu(folder, "liennganh1"))
@@ -112,7 +112,7 @@ Public Class ReportTests
             Dim partII As New Dictionary(Of String, String)(common) From {
                 {"tieude", "THỐNG KÊ VIỆC THI HÀNH ÁN TẠI TRẠI GIAM"}, {"lanhdao", "TRẠI GIAM"}, {"tlanhdao", "Trần Văn Bình"},
                 {"nguoilap2", " "}, {"tnguoilap2", " "}}
-            Assert.Equal(partI, OpenReport(Function(m) m.ToolStripMenuItem1).Parameters)
+            Assert.Equal(partI, OpenReport(Function(m) m.BáoCáoLiênNgànhIToolStripMenuItem).Parameters)
             Assert.Equal(partII, OpenReport(Function(m) m.BáoCáoLiênNgànhPhầnIIToolStripMenuItem).Parameters)
         Finally
             main.Close()
