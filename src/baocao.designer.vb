@@ -23,7 +23,7 @@ Partial Class baocao
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Btonghop = New System.Windows.Forms.Button()
         Me.bthoat = New System.Windows.Forms.Button()
         Me.tngaybc = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -40,16 +40,16 @@ Partial Class baocao
         Me.ReportViewer1.Size = New System.Drawing.Size(663, 361)
         Me.ReportViewer1.TabIndex = 0
         '
-        'Button1
+        'Btonghop
         '
-        Me.Button1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.Button1.Location = New System.Drawing.Point(11, 385)
-        Me.Button1.Margin = New System.Windows.Forms.Padding(2)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 26)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Tổng hợp"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.Btonghop.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Btonghop.Location = New System.Drawing.Point(11, 385)
+        Me.Btonghop.Margin = New System.Windows.Forms.Padding(2)
+        Me.Btonghop.Name = "Btonghop"
+        Me.Btonghop.Size = New System.Drawing.Size(75, 26)
+        Me.Btonghop.TabIndex = 1
+        Me.Btonghop.Text = "Tổng hợp"
+        Me.Btonghop.UseVisualStyleBackColor = True
         '
         'bthoat
         '
@@ -92,7 +92,7 @@ Partial Class baocao
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.tngaybc)
         Me.Controls.Add(Me.bthoat)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Btonghop)
         Me.Controls.Add(Me.ReportViewer1)
         Me.Margin = New System.Windows.Forms.Padding(2)
         Me.Name = "baocao"
@@ -103,7 +103,7 @@ Partial Class baocao
 
     End Sub
     Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Btonghop As System.Windows.Forms.Button
     Friend WithEvents bthoat As System.Windows.Forms.Button
     Friend WithEvents tngaybc As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label

@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 
 Public Class baocao
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Btonghop_Click(sender As Object, e As EventArgs) Handles Btonghop.Click
         tbaocao()
         Dim con As New OleDbConnection
         Dim cmd As New OleDbCommand

@@ -31,7 +31,7 @@ Friend Module Reports
         Dim dialog As baocao = MyProject.Forms.baocao
         Dim result As New Viewed
         AddHandler dialog.Shown, Sub()
-                                     dialog.Button1.PerformClick()
+                                     dialog.Btonghop.PerformClick()
                                      result.Title = dialog.Text
                                      For Each line As String In dialog.ReportViewer1.Controls.OfType(Of TextBox)().Single().Lines
                                          result.Parameters(line.Substring(0, line.IndexOf(": "))) = line.Substring(line.IndexOf(": ") + 2)
