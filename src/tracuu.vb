@@ -47,11 +47,9 @@ Public Class tracuu
 
 
     Private Sub lds_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lds.Click
-        Dim maid As String
         ' The chosen unit code goes back through the module variable _xgiatri when the form
         ' closes.
-        maid = lds.SelectedItems(0).SubItems(0).Text
-        _xgiatri = maid.ToString
+        _xgiatri = lds.SelectedItems(0).SubItems(0).Text
         Me.Close()
     End Sub
 
@@ -59,9 +57,7 @@ Public Class tracuu
         If e.KeyCode = Windows.Forms.Keys.Enter Then
             ' Enter with nothing selected leaves the form open and _xgiatri unchanged.
             If lds.SelectedItems.Count = 0 Then Exit Sub
-            Dim maid As String
-            maid = lds.SelectedItems(0).SubItems(0).Text
-            _xgiatri = maid.ToString
+            _xgiatri = lds.SelectedItems(0).SubItems(0).Text
             Me.Close()
         End If
     End Sub
