@@ -6,7 +6,6 @@ Public Class baocao
     Private Sub Btonghop_Click(sender As Object, e As EventArgs) Handles Btonghop.Click
         tbaocao()
         Dim con As New OleDbConnection
-        Dim cmd As New OleDbCommand
         con.ConnectionString = _fchung
         con.Open()
         Dim dt As New DataTable
@@ -88,7 +87,6 @@ Public Class baocao
         ReportViewer1.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
         da.Dispose()
         dt.Dispose()
-        cmd.Dispose()
     End Sub
 
     Private Sub Bthoat_Click(sender As Object, e As EventArgs) Handles bthoat.Click
