@@ -86,7 +86,7 @@ Public Class batdau
         Dim dbreader As OleDb.OleDbDataReader = dbcmd.ExecuteReader
         If dbreader.Read() Then
             _xcoquan = dbreader("coquan").ToString()
-            _xdiadanh = (dbreader("diadanh").ToString())
+            _xdiadanh = dbreader("diadanh").ToString()
             _xdonvi = dbreader("donvi").ToString()
             _xtendonvi = dbreader("tendonvi").ToString()
         End If
