@@ -56,23 +56,23 @@ Module Module1
         Dim ketno As New OleDb.OleDbConnection()
         Dim strketno As String
         Dim ketnobc As New OleDb.OleDbConnection(), lenhbc As New OleDb.OleDbCommand(), drbc As OleDb.OleDbDataReader, strbc As String, bieu As String = "", t_bieu As String
-        Dim dingbo As New DataSet, bo As New OleDb.OleDbDataAdapter, oBuilder As OleDb.OleDbCommandBuilder
+        Dim dsbc As New DataSet, bo As New OleDb.OleDbDataAdapter, oBuilder As OleDb.OleDbCommandBuilder
         ketnobc.ConnectionString = _fchung
         ketnobc.Open()
         Try
             strbc = "SELECT * FROM " & _phan
             bo = New OleDb.OleDbDataAdapter(strbc, ketnobc)
-            bo.Fill(dingbo, _phan)
+            bo.Fill(dsbc, _phan)
             oBuilder = New OleDb.OleDbCommandBuilder(bo)
-            Dim dong As Integer = dingbo.Tables(_phan).Rows.Count
+            Dim dong As Integer = dsbc.Tables(_phan).Rows.Count
             For i As Integer = 0 To dong - 1
-                If dingbo.Tables(_phan).Rows(i).Item("madong").ToString <> "" Then
-                    dingbo.Tables(_phan).Rows(i).Item("solieu") = 0
+                If dsbc.Tables(_phan).Rows(i).Item("madong").ToString <> "" Then
+                    dsbc.Tables(_phan).Rows(i).Item("solieu") = 0
                     ' The data file is reopened only when bieu changes, so consecutive rows of one
                     ' bieu share a connection.
-                    If bieu <> dingbo.Tables(_phan).Rows(i).Item("bieu").ToString Then
+                    If bieu <> dsbc.Tables(_phan).Rows(i).Item("bieu").ToString Then
                         ketno.Close()
-                        bieu = dingbo.Tables(_phan).Rows(i).Item("bieu").ToString
+                        bieu = dsbc.Tables(_phan).Rows(i).Item("bieu").ToString
                         If Not File.Exists(_thumuc & "\data\" + bieu + _ky + _nam + ".t" + _xdonvi) Then GoTo p_sauketthuc
                         If (bieu = "B05" Or bieu = "B06") And _bang = "hd" Then GoTo p_sauketthuc
                         ' Example: bieu "B01", _ky "K1", _nam "N1", _xdonvi "01" opens
@@ -88,14 +88,14 @@ Module Module1
                         ' "ha" maps to table haicap, any other code to code & "ata", e.g. "hd" gives
                         ' hdata; phu is appended, so phu "1" gives hdata1.
                         If _bang = "ha" Then t_bieu = "haicap" Else t_bieu = _bang + "ata"
-                        strbc = "SELECT sum(" & dingbo.Tables(_phan).Rows(i).Item("congthuc").ToString & ") as tong from " + t_bieu + dingbo.Tables(_phan).Rows(i).Item("phu").ToString
+                        strbc = "SELECT sum(" & dsbc.Tables(_phan).Rows(i).Item("congthuc").ToString & ") as tong from " + t_bieu + dsbc.Tables(_phan).Rows(i).Item("phu").ToString
 
                         lenhbc = New OleDb.OleDbCommand(strbc, ketno)
                         drbc = lenhbc.ExecuteReader
                         If drbc.Read Then
                             ' A sum over no rows is DBNull, which gives an empty string and leaves
                             ' solieu at 0.
-                            If drbc("tong").ToString <> Nothing Then dingbo.Tables(_phan).Rows(i).Item("solieu") = drbc("tong").ToString
+                            If drbc("tong").ToString <> Nothing Then dsbc.Tables(_phan).Rows(i).Item("solieu") = drbc("tong").ToString
                         End If
                         drbc.Close()
                     Catch ex As Exception
@@ -107,7 +107,7 @@ p_sauketthuc:
             Next
             ' The command builder needs a primary key on _phan to build this update command.
             oBuilder.GetUpdateCommand()
-            bo.Update(dingbo, _phan)
+            bo.Update(dsbc, _phan)
         Finally
             ketno.Close()
             ketnobc.Close()
